@@ -318,6 +318,15 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Sets Month to the three-letter name of the month number in Temp1, for dates such as
+    ''' "15-Jan-2023". A number outside 1 to 12 gives "---".
+    ''' </summary>
+    Private Sub Convert_Month()
+        Month = "---"
+        If Temp1 >= 1 And Temp1 <= 12 Then Month = Mid("JanFebMarAprMayJunJulAugSepOctNovDec", CInt(Temp1) * 3 - 2, 3)
+    End Sub
+
 #End Region
 
 #Region "TRIAXUS PROFILER FORM_LOAD"

@@ -437,151 +437,10 @@ Partial Public Class Form1
                 End If
 
                 UTMref = ""
-                B2 = Latitude
-                B3 = Longitude
-                ' Outside -80 to 84 latitude the sub ends with no UTM line printed. This is the
-                ' last block, so nothing else is skipped.
-                If B2 < -80 Or B2 > 84 Then
-                    Exit Sub
-                End If
-                If B3 < -180 Or B3 > 180 Then
-                    Exit Sub
-                End If
-
-                B7 = Int((B2 + 80) / 8)
-                If B7 = 0 Then
-                    C7 = "C"
-                End If
-                If B7 = 1 Then
-                    C7 = "D"
-                End If
-                If B7 = 2 Then
-                    C7 = "E"
-                End If
-                If B7 = 3 Then
-                    C7 = "F"
-                End If
-                If B7 = 4 Then
-                    C7 = "G"
-                End If
-                If B7 = 5 Then
-                    C7 = "H"
-                End If
-                If B7 = 6 Then
-                    C7 = "J"
-                End If
-                If B7 = 7 Then
-                    C7 = "K"
-                End If
-                If B7 = 8 Then
-                    C7 = "L"
-                End If
-                If B7 = 9 Then
-                    C7 = "M"
-                End If
-                If B7 = 10 Then
-                    C7 = "N"
-                End If
-                If B7 = 11 Then
-                    C7 = "P"
-                End If
-                If B7 = 12 Then
-                    C7 = "Q"
-                End If
-                If B7 = 13 Then
-                    C7 = "R"
-                End If
-                If B7 = 14 Then
-                    C7 = "S"
-                End If
-                If B7 = 15 Then
-                    C7 = "T"
-                End If
-                If B7 = 16 Then
-                    C7 = "U"
-                End If
-                If B7 = 17 Then
-                    C7 = "V"
-                End If
-                If B7 = 18 Then
-                    C7 = "W"
-                End If
-                If B7 = 19 Then
-                    C7 = "X"
-                End If
-                ' B7 reaches 20 only for latitudes from 80 to 84, so band X spans 72 to 84. The
-                ' range check above keeps B7 within 0 to 20, so C7 is always set.
-                If B7 = 20 Then
-                    C7 = "X"
-                End If
-                ' Mod wraps a longitude of 180 back to zone 1. A longitude of -1.09 gives
-                ' Int(178.91/6) + 1 = 30.
-                F7 = Int(((B3 + 180) Mod 360) / 6) + 1
-                ' In band V, longitudes from 3 to 6 east move into zone 32.
-                If C7 = "V" And B3 >= 3 And B3 < 6 Then
-                    F9 = F7 + 1
-                Else
-                    F9 = F7
-                End If
-                ' In band X from 0 to 42 east only the odd zones 31, 33, 35 and 37 are used. A
-                ' longitude of 8.9 gives 31 and 9 gives 33.
-                If C7 = "X" And B3 >= 0 And B3 < 42 Then
-                    F11 = Int((B3 + 3) / 12) * 2 + 31
-                Else
-                    F11 = F9
-                End If
-                ' This is the central meridian of the zone in degrees. Zone 30 gives 29 * 6 - 177
-                ' = -3.
-                F13 = (F11 - 1) * 6 - 177
-
-                ' F0 multiplies both the easting and the northing series below.
-                E16 = F0
-                ' These are the WGS84 semi-major and semi-minor axes in metres. H16 is the
-                ' eccentricity squared and I16 is the third flattening n.
-                F16 = 6378137
-                G16 = 6356752.3142
-                H16 = 1 - ((G16 ^ 2) / (F16 ^ 2))
-                I16 = (F16 - G16) / (F16 + G16)
-                ' 0.017453293 converts degrees to radians. E19 is the longitude measured from the
-                ' central meridian.
-                E19 = (B3 - F13) * 0.017453293
-                F19 = B2 * 0.017453293
-                E22 = G16 * (1 + I16 + 5 * (I16 ^ 2) / 4 + 5 * (I16 ^ 3) / 4)
-                F22 = (-G16) * (3 * I16 / 2 + 3 * (I16 ^ 2) / 2 + 21 * (I16 ^ 3) / 16)
-                G22 = G16 * (15 * (I16 ^ 2) / 16 + 15 * (I16 ^ 3) / 16)
-                H22 = (-35) * G16 * (I16 ^ 3) / 48
-                ' This is the meridian arc length in metres from the equator to the latitude.
-                E25 = E22 * F19 + F22 * Math.Sin(2 * F19) + G22 * Math.Sin(4 * F19) + H22 * Math.Sin(6 * F19)
-                E28 = Math.Cos(F19)
-                F28 = Math.Tan(F19)
-                ' H28 and I28 are the radii of curvature across and along the meridian, and J28 is
-                ' their ratio.
-                H28 = F16 / Math.Sqrt(1 - (H16 * (Math.Sin(F19) ^ 2)))
-                I28 = (H28 ^ 3) * (1 - H16) / (F16 ^ 2)
-                J28 = H28 / I28
-                E31 = J28 - (F28 ^ 2)
-                F31 = 4 * (J28 ^ 2) + J28 - (F28 ^ 2)
-                G31 = 4 * (J28 ^ 3) * (1 - (6 * (F28 ^ 2))) + (J28 ^ 2) * (1 + (8 * (F28 ^ 2))) - (2 * J28 * (F28 ^ 2)) + (F28 ^ 4)
-                H31 = 8 * (J28 ^ 4) * (11 - (24 * (F28 ^ 2))) - (28 * (J28 ^ 3) * (1 - (6 * (F28 ^ 2)))) + ((J28 ^ 2) * (1 - (32 * (F28 ^ 2)))) - (2 * J28 * (F28 ^ 2)) + (F28 ^ 4)
-                I31 = 61 - (479 * (F28 ^ 2)) + (179 * (F28 ^ 4)) - (F28 ^ 6)
-                J31 = 1385 - (3111 * (F28 ^ 2)) + (543 * (F28 ^ 4)) - (F28 ^ 6)
-                ' The easting series runs to the seventh power of the longitude offset and the
-                ' northing to the eighth; every term is scaled by E16.
-                E34 = E16 * H28 * (E19 * E28 + ((E19 ^ 3) * (E28 ^ 3) * E31 / 6) + ((E19 ^ 5) * (E28 ^ 5) * G31 / 120) + ((E19 ^ 7) * (E28 ^ 7) * I31 / 5040))
-                F34 = E16 * (E25 + (((E19 ^ 2) * H28 * (E28 ^ 2) * F28) / 2) + (((E19 ^ 4) * H28 * (E28 ^ 4) * F28 * F31) / 24) + ((E19 ^ 6) * H28 * (E28 ^ 6) * F28 * H31 / 720) + ((E19 ^ 8) * H28 * (E28 ^ 8) * F28 * J31 / 40320))
-                ' Adds the 500000 m false easting. Int of x + 0.5 rounds halves upward.
-                H34 = Int((E34 + 500000) + 0.5)
-                If F34 >= 0 Then
-                    I34 = Int(F34 + 0.5)
-                Else
-                    ' Southern latitudes get the 10000000 m false northing so the northing stays
-                    ' positive.
-                    I34 = Int(F34 + 10000000 + 0.5)
-                End If
-
-                ' The zone is written as two digits, followed by the band letter, a six-digit
-                ' easting and a seven-digit northing.
-                UTMref = Format(F11, "00") + C7 + " " + Format(H34, "000000") + " " + Format(I34, "0000000")
+                map_to_UTM()
+                ' Outside -80 to 84 latitude map_to_UTM leaves UTMref empty, and no UTM line is
+                ' printed. This is the last block, so nothing else is skipped.
+                If UTMref = "" Then Exit Sub
 
                 text_out = "UTM: " + UTMref
 
@@ -593,6 +452,172 @@ Partial Public Class Form1
 
     End Sub
 
+
+    ''' <summary>
+    ''' Latitude and Longitude, in signed decimal degrees, to the UTM reference in UTMref: zone, band
+    ''' letter, easting and northing.
+    ''' </summary>
+    Private Sub map_to_UTM()
+        B2 = Latitude
+        B3 = Longitude
+' Outside -80 to 84 latitude or -180 to 180 longitude UTMref is left as the caller set it.
+        If B2 < -80 Or B2 > 84 Then
+            Exit Sub
+        End If
+        If B3 < -180 Or B3 > 180 Then
+            Exit Sub
+        End If
+
+        B7 = Int((B2 + 80) / 8)
+        If B7 = 0 Then
+            C7 = "C"
+        End If
+        If B7 = 1 Then
+            C7 = "D"
+        End If
+        If B7 = 2 Then
+            C7 = "E"
+        End If
+        If B7 = 3 Then
+            C7 = "F"
+        End If
+        If B7 = 4 Then
+            C7 = "G"
+        End If
+        If B7 = 5 Then
+            C7 = "H"
+        End If
+        If B7 = 6 Then
+            C7 = "J"
+        End If
+        If B7 = 7 Then
+            C7 = "K"
+        End If
+        If B7 = 8 Then
+            C7 = "L"
+        End If
+        If B7 = 9 Then
+            C7 = "M"
+        End If
+        If B7 = 10 Then
+            C7 = "N"
+        End If
+        If B7 = 11 Then
+            C7 = "P"
+        End If
+        If B7 = 12 Then
+            C7 = "Q"
+        End If
+        If B7 = 13 Then
+            C7 = "R"
+        End If
+        If B7 = 14 Then
+            C7 = "S"
+        End If
+        If B7 = 15 Then
+            C7 = "T"
+        End If
+        If B7 = 16 Then
+            C7 = "U"
+        End If
+        If B7 = 17 Then
+            C7 = "V"
+        End If
+        If B7 = 18 Then
+            C7 = "W"
+        End If
+        If B7 = 19 Then
+            C7 = "X"
+        End If
+        ' B7 reaches 20 only for latitudes from 80 to 84, so band X spans 72 to 84. The
+        ' range check above keeps B7 within 0 to 20, so C7 is always set.
+        If B7 = 20 Then
+            C7 = "X"
+        End If
+        ' Mod wraps a longitude of 180 back to zone 1. A longitude of -1.09 gives
+        ' Int(178.91/6) + 1 = 30.
+        F7 = Int(((B3 + 180) Mod 360) / 6) + 1
+        ' In band V, longitudes from 3 to 6 east move into zone 32.
+        If C7 = "V" And B3 >= 3 And B3 < 6 Then
+            F9 = F7 + 1
+        Else
+            F9 = F7
+        End If
+        ' In band X from 0 to 42 east only the odd zones 31, 33, 35 and 37 are used. A
+        ' longitude of 8.9 gives 31 and 9 gives 33.
+        If C7 = "X" And B3 >= 0 And B3 < 42 Then
+            F11 = Int((B3 + 3) / 12) * 2 + 31
+        Else
+            F11 = F9
+        End If
+        ' This is the central meridian of the zone in degrees. Zone 30 gives 29 * 6 - 177
+        ' = -3.
+        F13 = (F11 - 1) * 6 - 177
+
+        ' F0 multiplies both the easting and the northing series below.
+        E16 = F0
+        ' These are the WGS84 semi-major and semi-minor axes in metres. H16 is the
+        ' eccentricity squared and I16 is the third flattening n.
+        F16 = 6378137
+        G16 = 6356752.3142
+        H16 = 1 - ((G16 ^ 2) / (F16 ^ 2))
+        I16 = (F16 - G16) / (F16 + G16)
+        ' 0.017453293 converts degrees to radians. E19 is the longitude measured from the
+        ' central meridian.
+        E19 = (B3 - F13) * 0.017453293
+        F19 = B2 * 0.017453293
+        E22 = G16 * (1 + I16 + 5 * (I16 ^ 2) / 4 + 5 * (I16 ^ 3) / 4)
+        F22 = (-G16) * (3 * I16 / 2 + 3 * (I16 ^ 2) / 2 + 21 * (I16 ^ 3) / 16)
+        G22 = G16 * (15 * (I16 ^ 2) / 16 + 15 * (I16 ^ 3) / 16)
+        H22 = (-35) * G16 * (I16 ^ 3) / 48
+        ' This is the meridian arc length in metres from the equator to the latitude.
+        E25 = E22 * F19 + F22 * Math.Sin(2 * F19) + G22 * Math.Sin(4 * F19) + H22 * Math.Sin(6 * F19)
+        E28 = Math.Cos(F19)
+        F28 = Math.Tan(F19)
+        ' H28 and I28 are the radii of curvature across and along the meridian, and J28 is
+        ' their ratio.
+        H28 = F16 / Math.Sqrt(1 - (H16 * (Math.Sin(F19) ^ 2)))
+        I28 = (H28 ^ 3) * (1 - H16) / (F16 ^ 2)
+        J28 = H28 / I28
+        E31 = J28 - (F28 ^ 2)
+        F31 = 4 * (J28 ^ 2) + J28 - (F28 ^ 2)
+        G31 = 4 * (J28 ^ 3) * (1 - (6 * (F28 ^ 2))) + (J28 ^ 2) * (1 + (8 * (F28 ^ 2))) - (2 * J28 * (F28 ^ 2)) + (F28 ^ 4)
+        H31 = 8 * (J28 ^ 4) * (11 - (24 * (F28 ^ 2))) - (28 * (J28 ^ 3) * (1 - (6 * (F28 ^ 2)))) + ((J28 ^ 2) * (1 - (32 * (F28 ^ 2)))) - (2 * J28 * (F28 ^ 2)) + (F28 ^ 4)
+        I31 = 61 - (479 * (F28 ^ 2)) + (179 * (F28 ^ 4)) - (F28 ^ 6)
+        J31 = 1385 - (3111 * (F28 ^ 2)) + (543 * (F28 ^ 4)) - (F28 ^ 6)
+        ' The easting series runs to the seventh power of the longitude offset and the
+        ' northing to the eighth; every term is scaled by E16.
+        E34 = E16 * H28 * (E19 * E28 + ((E19 ^ 3) * (E28 ^ 3) * E31 / 6) + ((E19 ^ 5) * (E28 ^ 5) * G31 / 120) + ((E19 ^ 7) * (E28 ^ 7) * I31 / 5040))
+        F34 = E16 * (E25 + (((E19 ^ 2) * H28 * (E28 ^ 2) * F28) / 2) + (((E19 ^ 4) * H28 * (E28 ^ 4) * F28 * F31) / 24) + ((E19 ^ 6) * H28 * (E28 ^ 6) * F28 * H31 / 720) + ((E19 ^ 8) * H28 * (E28 ^ 8) * F28 * J31 / 40320))
+        ' Adds the 500000 m false easting. Int of x + 0.5 rounds halves upward.
+        H34 = Int((E34 + 500000) + 0.5)
+        If F34 >= 0 Then
+            I34 = Int(F34 + 0.5)
+        Else
+            ' Southern latitudes get the 10000000 m false northing so the northing stays
+            ' positive.
+            I34 = Int(F34 + 10000000 + 0.5)
+        End If
+
+        ' The zone is written as two digits, followed by the band letter, a six-digit
+        ' easting and a seven-digit northing.
+        UTMref = Format(F11, "00") + C7 + " " + Format(H34, "000000") + " " + Format(I34, "0000000")
+    End Sub
+
+    ''' <summary>
+    ''' Digilat and Digilon of the record at index Record, in unsigned decimal degrees, from the
+    ''' degree and decimal-minute digits in columns 26-33 and 35-43; LAT_DEG and LON_DEG hold the
+    ''' whole degrees and LAT_FRAC and LON_FRAC the fraction in ten-millionths. Val reads the "-"
+    ''' of a record without a fix as 0, so such a record gives 0 and raises no error.
+    ''' </summary>
+    Private Sub Convert_to_digilat()
+        Digilat(Record) = Val(Data(Record, 26)) * 10 + Val(Data(Record, 27)) + (Val(Data(Record, 28)) * 100000 + Val(Data(Record, 29)) * 10000 + Val(Data(Record, 30)) * 1000 + Val(Data(Record, 31)) * 100 + Val(Data(Record, 32)) * 10 + Val(Data(Record, 33))) / 600000
+        Digilon(Record) = Val(Data(Record, 35)) * 100 + Val(Data(Record, 36)) * 10 + Val(Data(Record, 37)) + (Val(Data(Record, 38)) * 100000 + Val(Data(Record, 39)) * 10000 + Val(Data(Record, 40)) * 1000 + Val(Data(Record, 41)) * 100 + Val(Data(Record, 42)) * 10 + Val(Data(Record, 43))) / 600000
+        LAT_DEG(Record) = Int(Digilat(Record))
+        LAT_FRAC(Record) = Int((Digilat(Record) - LAT_DEG(Record)) * 10000000 + 0.5)
+        LON_DEG(Record) = Int(Digilon(Record))
+        LON_FRAC(Record) = Int((Digilon(Record) - LON_DEG(Record)) * 10000000 + 0.5)
+    End Sub
 
 #End Region
 

@@ -298,6 +298,53 @@ PROBLEM_SAVING:
     End Sub
     Private Const n As Double = 0.0016863406406478845
 
+    ''' <summary>
+    ''' Latitude and Longitude, in signed decimal degrees, to the national grid easting and northing
+    ''' (Grideast, Gridnorth) by the transverse Mercator projection from the true origin 49 N 2 W
+    ''' at 400000 m E, -100000 m N; grid_to_os_ref then makes Gridref. A and B are the ellipsoid's
+    ''' axes already multiplied by the scale factor F0.
+    ''' </summary>
+    Private Sub map_to_os_grid_ref()
+        PHI0 = 49 * PI / 180
+        LAMBDA0 = -2 * PI / 180
+        E0 = 400000
+        N0 = -100000
+        phi = Latitude * PI / 180
+        P = Longitude * PI / 180 - LAMBDA0
+        nu = A / Math.Sqrt(1 - e2 * Math.Sin(phi) ^ 2)
+        rho = A * (1 - e2) / (1 - e2 * Math.Sin(phi) ^ 2) ^ 1.5
+        eta2 = nu / rho - 1
+        diff = phi - PHI0
+        sum = phi + PHI0
+        ' M is the meridional arc from the origin's latitude to phi.
+        M = B * ((1 + n + 5 / 4 * n2 + 5 / 4 * n3) * diff - (3 * n + 3 * n2 + 21 / 8 * n3) * Math.Sin(diff) * Math.Cos(sum) _
+            + (15 / 8 * n2 + 15 / 8 * n3) * Math.Sin(2 * diff) * Math.Cos(2 * sum) - 35 / 24 * n3 * Math.Sin(3 * diff) * Math.Cos(3 * sum))
+        Gridnorth = M + N0 + nu / 2 * Math.Sin(phi) * Math.Cos(phi) * P ^ 2 _
+            + nu / 24 * Math.Sin(phi) * Math.Cos(phi) ^ 3 * (5 - Math.Tan(phi) ^ 2 + 9 * eta2) * P ^ 4 _
+            + nu / 720 * Math.Sin(phi) * Math.Cos(phi) ^ 5 * (61 - 58 * Math.Tan(phi) ^ 2 + Math.Tan(phi) ^ 4) * P ^ 6
+        Grideast = E0 + nu * Math.Cos(phi) * P + nu / 6 * Math.Cos(phi) ^ 3 * (nu / rho - Math.Tan(phi) ^ 2) * P ^ 3 _
+            + nu / 120 * Math.Cos(phi) ^ 5 * (5 - 18 * Math.Tan(phi) ^ 2 + Math.Tan(phi) ^ 4 + 14 * eta2 - 58 * Math.Tan(phi) ^ 2 * eta2) * P ^ 5
+        ' grid_to_os_ref checks the position in thousandths of an arc-second; degrees are put back
+        ' for the callers, which go on to map_to_UTM.
+        Latitude = Latitude * 3600000
+        Longitude = Longitude * 3600000
+        grid_to_os_ref()
+        Latitude = Latitude / 3600000
+        Longitude = Longitude / 3600000
+    End Sub
+
+    ''' <summary>
+    ''' Lists records 0 to Maxrecord in CheckedListBox1 under Label29's headings: the tag (record +
+    ''' 1), the date and the time, each ticked unless column 17 holds "-", as CheckAllBox ticks them.
+    ''' </summary>
+    Private Sub Fill_Checkbox()
+        CheckedListBox1.Items.Clear()
+        For xx = 0 To CInt(Maxrecord)
+            CheckedListBox1.Items.Add(Format(xx + 1, "0000") & "    " & Data(xx, 0) & Data(xx, 1) & "/" & Data(xx, 2) & Data(xx, 3) & "/" & Data(xx, 4) & Data(xx, 5) _
+                & "    " & Data(xx, 6) & Data(xx, 7) & ":" & Data(xx, 8) & Data(xx, 9) & ":" & Data(xx, 10) & Data(xx, 11), Data(xx, 17) <> "-")
+        Next
+    End Sub
+
     Public Sub grid_to_os_ref()
         ' Easting must lie strictly between 0 and 700000 and northing strictly between 0 and
         ' 1000000. Latitude and Longitude are then checked against fixed bounds in their stored
