@@ -299,11 +299,7 @@ Trip1:
                 MSN(7) = SerialPort1.ReadByte
                 MSN(8) = SerialPort1.ReadByte
                 MSN(9) = SerialPort1.ReadByte
-                Equipment_box.Enabled = True
-                Meter_details_box.Text = "S/N:" & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " S/W:" & CType(MFW(1), String) & "." & CType(MFW(2), String) & CType(MFW(3), String)
-
-
-                data_filename = "Aquameter " & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " Data"
+                Show_meter_details()
             End If
             CharX = ""
             CharY = ""
@@ -342,16 +338,6 @@ Trip1:
         TextBox1.Text = ""
         Fill_Checkbox()
         Button1.Visible = False
-
-        ' Selects the first record whose character 19 is not "-".
-        For Record = 0 To Maxrecord
-
-            If Data(Record, 19) <> "-" Then
-                CheckedListBox1.SetSelected(Record, True)
-                Exit For
-
-            End If
-        Next
 
 
         If English_Button.Checked = True Then
@@ -412,6 +398,16 @@ L3:
         Maxrecord = Filecount
         GoTo Trip1
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the model 6 meter's serial number and firmware from MSN and MFW, and names the raw
+    ''' data file after the serial number.
+    ''' </summary>
+    Private Sub Show_meter_details()
+        Equipment_box.Enabled = True
+        Meter_details_box.Text = "S/N:" & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " S/W:" & CType(MFW(1), String) & "." & CType(MFW(2), String) & CType(MFW(3), String)
+        data_filename = "Aquameter " & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " Data"
     End Sub
 
 End Class

@@ -296,6 +296,91 @@ PROBLEM_SAVING:
         file_open_error.ShowDialog()
 
     End Sub
+    ''' <summary>
+    ''' Reads back the .amf layout that SAVE_RAW_DATA_Click writes, then lists and shows the records as
+    ''' the end of an upload does. A file not in that layout ends in File_Corrupt, which keeps the
+    ''' records read before the damage.
+    ''' </summary>
+    Private Sub OPEN_FILE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPEN_FILE.Click
+        Dim fields() As String
+        Dim first As Integer             'Index in fields of the record's first field
+        If Timer1.Enabled = True Then Exit Sub
+        If Filesaved = 0 Then
+            DATA_NOT_SAVED()
+        End If
+
+        OpenFileDialog1.FileName = ""
+        If English_Button.Checked = True Then OpenFileDialog1.Title = "Open Raw Data File in .amf Format"
+        If French_Button.Checked = True Then OpenFileDialog1.Title = "Ouvrir le fichier de données brutes (.amf)"
+        If German_Button.Checked = True Then OpenFileDialog1.Title = "Rohdaten-Datei öffnen (.amf)"
+        If Spanish_Button.Checked = True Then OpenFileDialog1.Title = "Abrir archivo de datos brutos en formato .amf"
+        OpenFileDialog1.Filter = "Aquameter Files (*.amf)|*.amf"
+        If OpenFileDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+        If OpenFileDialog1.FileName = "" Then Exit Sub
+        Filename = OpenFileDialog1.FileName
+
+        Me.Cursor = Cursors.WaitCursor
+        Clear_all_boxes()
+        CheckedListBox1.Items.Clear()
+        Equipment_box.Enabled = False
+        data_filename = ""
+        Maxrecord = -1
+        Filecount = -1
+        Filesaved = 1
+        SENT_LENGTH = 320
+        GS_LENGTH = 76
+        On Error GoTo Corrupt
+        FileOpen(1, Filename, OpenMode.Input, OpenAccess.Read)
+        ' The first line holds the header, "$", the version code and the four count digits, and
+        ' then the first record.
+        fields = Split(LineInput(1), ",")
+        METER_VER = InStr("#%*2Z", fields(1)) + 1
+        If fields(0) <> "$" Or Len(fields(1)) <> 1 Or METER_VER < 2 Then GoTo Corrupt
+        Max_d4 = fields(2)
+        Max_d3 = fields(3)
+        Max_d2 = fields(4)
+        Max_d1 = fields(5)
+        first = 6
+        ' A record line holds SENT_LENGTH + 1 fields and, for version 6, GS_LENGTH + 1 byte values,
+        ' each followed by a comma.
+        Do While UBound(fields) = first + SENT_LENGTH + 1 + IIf(METER_VER = 6, GS_LENGTH + 1, 0)
+            For yy = 0 To SENT_LENGTH
+                Data(Filecount + 1, yy) = fields(first + yy)
+            Next
+            If METER_VER = 6 Then
+                For yy = 0 To GS_LENGTH
+                    GS_Data(Filecount + 1, yy) = CByte(fields(first + SENT_LENGTH + 1 + yy))
+                Next
+            End If
+            Filecount = Filecount + 1
+            first = 0
+            fields = Split(LineInput(1), ",")
+        Loop
+        ' Version 6 ends its records with the 3 firmware and 9 serial number bytes.
+        If METER_VER = 6 Then
+            If UBound(fields) <> 11 Then GoTo Corrupt
+            For yy = 1 To 3
+                MFW(yy) = CByte(fields(yy - 1))
+            Next
+            For yy = 1 To 9
+                MSN(yy) = CByte(fields(yy + 2))
+            Next
+            Show_meter_details()
+            fields = Split(LineInput(1), ",")
+        End If
+        If UBound(fields) <> 0 Or fields(0) <> "$$" Then GoTo Corrupt
+        FileClose(1)
+        Maxrecord = Filecount
+        GoTo Show_records
+Corrupt:
+        File_Corrupt()
+Show_records:
+        On Error Resume Next
+        FILE_NAME_BOX.Text = "Raw Data File: " & Filename
+        Fill_Checkbox()
+        Me.Cursor = Cursors.Arrow
+    End Sub
+
     Private Const n As Double = 0.0016863406406478845
 
     ''' <summary>
@@ -335,13 +420,24 @@ PROBLEM_SAVING:
 
     ''' <summary>
     ''' Lists records 0 to Maxrecord in CheckedListBox1 under Label29's headings: the tag (record +
-    ''' 1), the date and the time, each ticked unless column 17 holds "-", as CheckAllBox ticks them.
+    ''' 1), the date and the time, each ticked unless column 17 holds "-", as CheckAllBox ticks them;
+    ''' then shows the first record that is not empty.
     ''' </summary>
     Private Sub Fill_Checkbox()
         CheckedListBox1.Items.Clear()
         For xx = 0 To CInt(Maxrecord)
             CheckedListBox1.Items.Add(Format(xx + 1, "0000") & "    " & Data(xx, 0) & Data(xx, 1) & "/" & Data(xx, 2) & Data(xx, 3) & "/" & Data(xx, 4) & Data(xx, 5) _
                 & "    " & Data(xx, 6) & Data(xx, 7) & ":" & Data(xx, 8) & Data(xx, 9) & ":" & Data(xx, 10) & Data(xx, 11), Data(xx, 17) <> "-")
+        Next
+
+        ' Selects the first record whose character 19 is not "-".
+        For Record = 0 To Maxrecord
+
+            If Data(Record, 19) <> "-" Then
+                CheckedListBox1.SetSelected(Record, True)
+                Exit For
+
+            End If
         Next
     End Sub
 

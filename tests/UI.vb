@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' One main form and one UI thread serve every test, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The program's UI thread for the tests. The main form is made on it as the start makes it
 ''' (My.MyApplication.OnCreateMainForm), and every call to the form runs there, while the test
@@ -98,6 +101,41 @@ Public Module UI
     ''' <summary>A control of the form by its field name.</summary>
     Public Function Child(Of T)(form As Form, name As String) As T
         Return DirectCast(Field(form, name), T)
+    End Function
+
+    ''' <summary>Clicks a control as a user does: OnClick raises its Click, and ticks a check box or radio button first.</summary>
+    Public Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", all).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks the form's control of this name on the UI thread, and returns at once.</summary>
+    Public Function BeginClick(form As Form, name As String) As IAsyncResult
+        Dim control = Child(Of Control)(form, name)
+        Return Begin(Sub() Click(control))
+    End Function
+
+    ''' <summary>Opens an .amf file through OPEN_FILE and its dialog.</summary>
+    Public Sub OpenRawData(form As Form, path As String)
+        Dim started = BeginClick(form, "OPEN_FILE")
+        AnswerFile(form, "OpenFileDialog1", path)
+        Finish(started)
+    End Sub
+
+    ''' <summary>Saves the records through SAVE_RAW_DATA and its dialog.</summary>
+    Public Sub SaveRawData(form As Form, path As String)
+        Dim started = BeginClick(form, "SAVE_RAW_DATA")
+        AnswerFile(form, "SaveFileDialog1", path)
+        Finish(started)
+    End Sub
+
+    ''' <summary>A test data file in tests/data.</summary>
+    Public Function DataFile(name As String) As String
+        Return IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name)
+    End Function
+
+    ''' <summary>A new path in the temporary folder that no file has yet.</summary>
+    Public Function NewPath(extension As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "aqualink-" & Guid.NewGuid().ToString("N") & extension)
     End Function
 
     ''' <summary>The open window with this Name, or Nothing.</summary>
