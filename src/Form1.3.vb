@@ -400,6 +400,10 @@ L3:
 
     End Sub
 
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Cancel_Flag = 1
+    End Sub
+
     ''' <summary>
     ''' Shows the model 6 meter's serial number and firmware from MSN and MFW, and names the raw
     ''' data file after the serial number.

@@ -2,17 +2,7 @@ Imports System.IO
 
 ''' <summary>Opening raw data files and showing their records (jobs 4, 5, 6 and 9).</summary>
 Public Class RecordTests
-    Implements IDisposable
-
-    Private ReadOnly form As Form = StartProgram()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        EndProgram(form)
-    End Sub
-
-    Private Function Text(name As String) As String
-        Return Run(Function() Child(Of Control)(form, name).Text)
-    End Function
+    Inherits FormTest
 
     Private Sub SelectRecord(index As Integer)
         Run(Sub() Child(Of CheckedListBox)(form, "CheckedListBox1").SelectedIndex = index)
@@ -23,7 +13,7 @@ Public Class RecordTests
     <InlineData("records4.amf", 2)>
     Public Sub SavedRawDataOpensBackToTheSameRecords(name As String, count As Integer)
         OpenRawData(form, DataFile(name))
-        Assert.Equal(count, Run(Function() Child(Of CheckedListBox)(form, "CheckedListBox1").Items.Count))
+        Assert.Equal(count, Listed())
         Assert.Equal("Raw Data File: " & DataFile(name), Text("FILE_NAME_BOX"))
         Dim saved = NewPath(".amf")
         SaveRawData(form, saved)
@@ -44,7 +34,7 @@ Public Class RecordTests
         Assert.StartsWith("The file you are trying to open is either corrupted", Answer("File_Corrupt_Box", "OK_Button"))
         Finish(started)
         Assert.Equal(0.0F, Field(form, "Maxrecord"))
-        Assert.Equal(1, Run(Function() Child(Of CheckedListBox)(form, "CheckedListBox1").Items.Count))
+        Assert.Equal(1, Listed())
         Assert.Equal("23.52°C", Text("TEMP_BOX"))
 
         ' A header with an unknown version code is damaged before any record.
@@ -55,7 +45,7 @@ Public Class RecordTests
         Answer("File_Corrupt_Box", "OK_Button")
         Finish(started)
         Assert.Equal(-1.0F, Field(form, "Maxrecord"))
-        Assert.Equal(0, Run(Function() Child(Of CheckedListBox)(form, "CheckedListBox1").Items.Count))
+        Assert.Equal(0, Listed())
         File.Delete(truncated)
         File.Delete(unknown)
     End Sub

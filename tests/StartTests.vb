@@ -1,11 +1,5 @@
 Public Class StartTests
-    Implements IDisposable
-
-    Private ReadOnly form As Form = StartProgram()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        EndProgram(form)
-    End Sub
+    Inherits FormTest
 
     <Fact>
     Public Sub StartOpensTheMainWindowInEnglishWithNothingLoaded()
@@ -16,6 +10,6 @@ Public Class StartTests
         Assert.Equal(-1.0F, Field(form, "Maxrecord"))
         Assert.Equal(-1, Field(form, "Filecount"))
         Assert.Equal(1, Field(form, "Filesaved"))
-        Assert.Equal(0, Run(Function() Child(Of CheckedListBox)(form, "CheckedListBox1").Items.Count))
+        Assert.Equal(0, Listed())
     End Sub
 End Class

@@ -70,8 +70,12 @@ Public Module UI
                    End Function)
     End Function
 
-    ''' <summary>Closes every open window but the form's own (a dialog left open by a failed test) and disposes the form.</summary>
+    ''' <summary>
+    ''' Closes every open window but the form's own (a dialog left open by a failed test) and
+    ''' disposes the form, with its records counted as saved so that nothing asks to save them.
+    ''' </summary>
     Public Sub EndProgram(form As Form)
+        SetField(form, "Filesaved", 1)
         Run(Sub()
                 For Each open In Application.OpenForms.Cast(Of Form)().ToList()
                     If open IsNot form Then open.Close()
