@@ -162,7 +162,19 @@ Partial Public Class Form1
         Filesaved = 1
         Me.Cursor = Cursors.Arrow
         Beep()
-        ' When no port exists at all, the no-port message replaces the text prepared earlier.
+        If English_Button.Checked = True Then
+            Error_box.Label1.Text = "Could not find Aquameter" & Chr(13) & Chr(10) & "Ensure Aquameter is connected, switched on" & Chr(13) & Chr(10) & "and displaying the 'USB CONNECTED' message"
+        End If
+        If French_Button.Checked = True Then
+            Error_box.Label1.Text = "Aquameter introuvable" & Chr(13) & Chr(10) & "Vérifier que l'Aquameter est connecté et allumé," & Chr(13) & Chr(10) & "et que le message 'USB CONNECTÉ' est affiché"
+        End If
+        If German_Button.Checked = True Then
+            Error_box.Label1.Text = "Aquameter nicht gefunden" & Chr(13) & Chr(10) & "Sicherstellen, dass Aquameter angeschlossen und eingeschaltet ist" & Chr(13) & Chr(10) & "und die Mitteilung 'USB ANGESCHLOSSEN' angezeigt wird"
+        End If
+        If Spanish_Button.Checked = True Then
+            Error_box.Label1.Text = "No se ha encontrado Aquameter" & Chr(13) & Chr(10) & "Asegúrese de que Aquameter está conectado, enchufado" & Chr(13) & Chr(10) & "y que muestre el mensaje USB CONECTADO"
+        End If
+        ' When no port exists at all, the no-port message replaces the text just set.
         If port_flag = 0 Then
             Error_box.Text = "Serial Port Error!"
             Error_box.Label1.Text = "No USB serial port detected " & Chr(13) & Chr(10) & "Ensure Aquameter is connected, Windows drivers are" & Chr(13) & Chr(10) & "correctly installed and have had time to load" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This can take several minutes"
@@ -179,18 +191,6 @@ Partial Public Class Form1
             SerialPort1.Close()
         End If
 
-        If English_Button.Checked = True Then
-            Error_box.Label1.Text = "Could not find Aquameter" & Chr(13) & Chr(10) & "Ensure Aquameter is connected, switched on" & Chr(13) & Chr(10) & "and displaying the 'USB CONNECTED' message"
-        End If
-        If French_Button.Checked = True Then
-            Error_box.Label1.Text = "Aquameter introuvable" & Chr(13) & Chr(10) & "Vérifier que l'Aquameter est connecté et allumé," & Chr(13) & Chr(10) & "et que le message 'USB CONNECTÉ' est affiché"
-        End If
-        If German_Button.Checked = True Then
-            Error_box.Label1.Text = "Aquameter nicht gefunden" & Chr(13) & Chr(10) & "Sicherstellen, dass Aquameter angeschlossen und eingeschaltet ist" & Chr(13) & Chr(10) & "und die Mitteilung 'USB ANGESCHLOSSEN' angezeigt wird"
-        End If
-        If Spanish_Button.Checked = True Then
-            Error_box.Label1.Text = "No se ha encontrado Aquameter" & Chr(13) & Chr(10) & "Asegúrese de que Aquameter está conectado, enchufado" & Chr(13) & Chr(10) & "y que muestre el mensaje USB CONECTADO"
-        End If
         If port_flag = 0 Then
             Error_box.Text = "Serial Port Error!"
             Error_box.Label1.Text = "No USB serial port detected " & Chr(13) & Chr(10) & "Ensure drivers are correctly installed and have had time to load"
