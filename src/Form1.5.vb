@@ -293,6 +293,8 @@ Partial Public Class Form1
 
             If LAT_CheckBox.Checked = True Then
                 Convert_to_digilat()
+                ' Cleared so that a record without a position does not repeat the cell before.
+                text_out = ""
                 ' Degrees and decimal minutes with a hemisphere letter, for example "N
                 ' 51°30.1234'".
                 If DD_MM_BUTTON.Checked = True Then text_out = (Data(Record, 25) & " " & Data(Record, 26) & Data(Record, 27) & "°" & Data(Record, 28) & Data(Record, 29) & "." & Data(Record, 30) & Data(Record, 31) & Data(Record, 32) & Data(Record, 33) & "'")
