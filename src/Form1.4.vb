@@ -254,11 +254,12 @@ Partial Public Class Form1
                     Print(1, text_out)
                 End If
 
-                ' Latitude and Longitude stay unsigned here; the S/W negation is applied only in
-                ' the restore after the loop.
+                ' Latitude and Longitude are signed for the grid references: S and W are negative.
                 Convert_to_digilat()
                 Latitude = Digilat(Record)
+                If Data(Record, 25) = "S" Then Latitude = Latitude * -1
                 Longitude = Digilon(Record)
+                If Data(Record, 34) = "W" Then Longitude = Longitude * -1
                 If LAT_CheckBox.Checked Then
                     If DD_MM_BUTTON.Checked Then text_out = "<b>Lat: </b>" & Data(Record, 25) & " " & Data(Record, 26) & Data(Record, 27) & " " & Data(Record, 28) & Data(Record, 29) & "." & Data(Record, 30) & Data(Record, 31) & Data(Record, 32) & Data(Record, 33) & "<br>"
                     If DD_MM_BUTTON.Checked = False Then text_out = "<b>Lat: </b>" & Data(Record, 25) & " " & Format((Digilat(Record)), "#0.00000") & "<br>"
