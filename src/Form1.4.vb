@@ -34,6 +34,7 @@ Partial Public Class Form1
             End If
         Next
         If Temp1 = 1 Then Call Google_warning()
+        If Temp2 > 200 Then Call Google_map_warning()
 
         ' With no checked record holding a valid position, nothing is exported and no dialog is
         ' shown.

@@ -307,6 +307,7 @@ Partial Public Class Form1
 
             If LON_CheckBox.Checked = True Then
                 Convert_to_digilat()
+                text_out = ""
                 If DD_MM_BUTTON.Checked = True Then text_out = (Data(Record, 34) & " " & Data(Record, 35) & Data(Record, 36) & Data(Record, 37) & "°" & Data(Record, 38) & Data(Record, 39) & "." & Data(Record, 40) & Data(Record, 41) & Data(Record, 42) & Data(Record, 43) & "'")
                 If DD_MM_BUTTON.Checked = False And Data(Record, 39) <> "-" Then text_out = Format(Digilon(Record), "##0.00000")
                 ' In decimal degrees, west is written as a negative value.
@@ -469,6 +470,100 @@ SKIPIT:
         Exit Sub
 ' Only failures before the On Error Resume Next reach this point, such as opening a file that is
 ' locked or read-only.
+Err_Out:
+        On Error Resume Next
+        ProgressBar1.Visible = False
+        GroupBox16.Visible = False
+        GroupBox8.Refresh()
+        Me.Cursor = Cursors.Arrow
+        Beep()
+        file_open_error.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the text report: the report header (operator, company, site name), then for each ticked
+    ''' record its tag, date and time, each ticked reading as the form shows it for that record, and
+    ''' its positions through print_pos.
+    ''' </summary>
+    Private Sub SAVE_AS_TEXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE_AS_TEXT.Click
+        If Timer1.Enabled = True Then Exit Sub
+        On Error GoTo Err_Out
+        If Maxrecord < 0 Then Exit Sub
+        If Record < 0 Then Exit Sub
+
+        SaveFileDialog1.FileName = ""
+        If English_Button.Checked = True Then SaveFileDialog1.Title = "Export Data as a Text Report"
+        If French_Button.Checked = True Then SaveFileDialog1.Title = "Exporter toutes les données cochées, sous forme de rapport texte"
+        If German_Button.Checked = True Then SaveFileDialog1.Title = "Als Text-Report exportieren"
+        If Spanish_Button.Checked = True Then SaveFileDialog1.Title = "Exportar datos en formato de informe de texto"
+        SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
+        SaveFileDialog1.AddExtension = True
+        SaveFileDialog1.DefaultExt = "Text Files (*.txt)|*.txt"
+        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.FileName = "" Then Exit Sub
+        Filename = SaveFileDialog1.FileName
+        FileOpen(1, Filename, OpenMode.Output, OpenAccess.Write)
+        ProgressBar1.Visible = True
+        ProgressBar1.Value = 0
+        GroupBox16.Visible = True
+        Refresh()
+        ' Only the dialog and opening the file reach Err_Out, as in SAVE_EXCEL_Click.
+        On Error Resume Next
+        Me.Cursor = Cursors.WaitCursor
+        PrintLine(1, Trim(Label26.Text) & " " & TextBox2.Text)
+        PrintLine(1, Trim(Label27.Text) & " " & TextBox3.Text)
+        PrintLine(1, Trim(Label28.Text) & " " & TextBox4.Text)
+        For Record = 0 To Maxrecord
+            If Maxrecord > 0 Then ProgressBar1.Value = (Record / Maxrecord * 100)
+            TextBox1.Text = "Exporting " & Record + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
+            TextBox1.Refresh()
+            If CheckedListBox1.GetItemChecked(Record) = False Then GoTo SKIP_RECORD
+            Temp1 = (CSng(Data(Record, 2)) * 10) + CSng(Data(Record, 3))
+            Decade = "-20"
+            Convert_Month()
+            PrintLine(1)
+            PrintLine(1, "Tag " & Format(Record + 1, "0000") & ": " & Data(Record, 0) & Data(Record, 1) & "-" & Month & Decade & Data(Record, 4) & Data(Record, 5) & " " _
+                & Data(Record, 6) & Data(Record, 7) & ":" & Data(Record, 8) & Data(Record, 9) & ":" & Data(Record, 10) & Data(Record, 11))
+            ' The boxes show the record as selecting it in the list does.
+            If Data(Record, 19) = "-" Then
+                Clear_all_boxes()
+            Else
+                fillboxes()
+            End If
+            If TEMP_CheckBox.Checked = True Then PrintLine(1, Label13.Text & " " & TEMP_BOX.Text)
+            If BARO_CheckBox.Checked = True Then PrintLine(1, Label7.Text & " " & BARO_BOX.Text)
+            If Depth_CheckBox.Checked = True Then PrintLine(1, Trim(Depth_Label.Text) & " " & DEPTH_BOX.Text)
+            If TURB_CHECKBOX.Checked = True Then PrintLine(1, Label1.Text & " " & TURB_BOX.Text)
+            If PH_CheckBox.Checked = True Then PrintLine(1, Label6.Text & " " & PH_BOX.Text)
+            If MV_CheckBox.Checked = True Then PrintLine(1, Label12.Text & " " & MV_BOX.Text)
+            If ORP_CheckBox.Checked = True Then PrintLine(1, Label11.Text & " " & ORP_BOX.Text)
+            If DO_Checkbox.Checked = True Then PrintLine(1, Label10.Text & " " & DO_BOX.Text)
+            If EC_CheckBox.Checked = True Then PrintLine(1, Label17.Text & " " & EC_BOX.Text)
+            If RES_CheckBox.Checked = True Then PrintLine(1, Label14.Text & " " & RES_BOX.Text)
+            If TDS_CheckBox.Checked = True Then PrintLine(1, Label21.Text & " " & TDS_BOX.Text)
+            If SAL_CheckBox.Checked = True Then PrintLine(1, Label18.Text & " " & SAL_BOX.Text)
+            If SSG_CheckBox.Checked = True Then PrintLine(1, Label20.Text & " " & SSG_BOX.Text)
+            If Ammonia_Checkbox.Checked = True Then PrintLine(1, Label61.Text & " " & AUX7_OUT.Text)
+            If AUX1_CheckBox.Checked = True Then PrintLine(1, AUX1_TYPE.Text & ": " & AUX1_OUT.Text)
+            If AUX2_CheckBox.Checked = True Then PrintLine(1, AUX2_TYPE.Text & ": " & AUX2_OUT.Text)
+            If AUX3_CheckBox.Checked = True Then PrintLine(1, AUX3_TYPE.Text & ": " & AUX3_OUT.Text)
+            If AUX4_CheckBox.Checked = True Then PrintLine(1, AUX4_TYPE.Text & ": " & AUX4_OUT.Text)
+            If AUX5_CheckBox.Checked = True Then PrintLine(1, AUX5_TYPE.Text & ": " & AUX5_OUT.Text)
+            If AUX6_CheckBox.Checked = True Then PrintLine(1, AUX6_TYPE.Text & ": " & AUX6_OUT.Text)
+            If ALT_CheckBox.Checked = True Then PrintLine(1, Label23.Text & " " & ALT_BOX.Text)
+            temp_record = Record
+            print_pos()
+            PrintLine(1)
+SKIP_RECORD:
+        Next Record
+        FileClose(1)
+        ProgressBar1.Visible = False
+        GroupBox16.Visible = False
+        Me.Cursor = Cursors.Arrow
+        ' The boxes show the selected record again.
+        CheckedListBox1_SelectedIndexChanged(CheckedListBox1, EventArgs.Empty)
+        Exit Sub
 Err_Out:
         On Error Resume Next
         ProgressBar1.Visible = False

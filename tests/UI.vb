@@ -137,6 +137,23 @@ Public Module UI
         Return IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name)
     End Function
 
+    ''' <summary>
+    ''' A copy of records.amf with count records: its first record, then its record number
+    ''' repeated (0 for the first, 1 for the second, which has no position).
+    ''' </summary>
+    Public Function ManyRecords(count As Integer, repeated As Integer) As String
+        ' The lines: the header with the first record, the second and third records, the firmware
+        ' and serial number line, "$$".
+        Dim lines = IO.File.ReadAllText(DataFile("records.amf")).Split({vbCrLf}, StringSplitOptions.None)
+        Dim text = "$,Z," & String.Join(",", CStr(9998 - (count - 1)).Select(Function(digit) CStr(digit))) & "," & lines(0).Substring(12)
+        For record = 2 To count
+            text &= vbCrLf & If(repeated = 0, lines(0).Substring(12), lines(repeated))
+        Next
+        Dim path = NewPath(".amf")
+        IO.File.WriteAllText(path, text & vbCrLf & lines(3) & vbCrLf & lines(4) & vbCrLf)
+        Return path
+    End Function
+
     ''' <summary>A new path in the temporary folder that no file has yet.</summary>
     Public Function NewPath(extension As String) As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), "aqualink-" & Guid.NewGuid().ToString("N") & extension)

@@ -16,18 +16,6 @@ Public Class UploadTests
         WaitFor(Function() Child(Of Control)(form, "FILE_NAME_BOX").Text = "Raw Data File: Not Saved")
     End Sub
 
-    ''' <summary>records.amf with record 2 repeated, count records in all.</summary>
-    Private Shared Function ManyRecords(count As Integer) As String
-        Dim lines = File.ReadAllText(DataFile("records.amf")).Split({vbCrLf}, StringSplitOptions.None)
-        Dim text = "$,Z," & String.Join(",", CStr(9998 - (count - 1)).Select(Function(digit) CStr(digit))) & "," & lines(0).Substring(12)
-        For record = 2 To count
-            text &= vbCrLf & lines(1)
-        Next
-        Dim path = NewPath(".amf")
-        File.WriteAllText(path, text & vbCrLf & lines(3) & vbCrLf & lines(4) & vbCrLf)
-        Return path
-    End Function
-
     <Fact>
     Public Sub UploadListsTheMetersRecordsAndSaveRawDataWritesTheSameRecords()
         Using New StandInMeter(DataFile("records.amf"))
@@ -56,7 +44,7 @@ Public Class UploadTests
 
     <Fact>
     Public Sub CancelEndsTheUploadAndKeepsTheCompleteRecords()
-        Dim file = ManyRecords(60)
+        Dim file = ManyRecords(60, 1)
         Using New StandInMeter(file)
             Upload()
             WaitFor(Function() CInt(Field(form, "Filecount")) >= 1)
