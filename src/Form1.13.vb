@@ -318,6 +318,14 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Label15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label15.Click
+
+    End Sub
+
+    Private Sub ProgressBar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressBar1.Click
+
+    End Sub
+
     ''' <summary>
     ''' Sets Month to the three-letter name of the month number in Temp1, for dates such as
     ''' "15-Jan-2023". A number outside 1 to 12 gives "---".

@@ -227,6 +227,78 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Spanish_Button_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles Spanish_Button.Click
+
+        English_Button.Checked = False
+        French_Button.Checked = False
+        German_Button.Checked = False
+
+
+        UPLOAD.Text = "Cargar datos del Aquameter"
+        OPEN_FILE.Text = "Abrir archivo de datos brutos"
+        SAVE_RAW_DATA.Text = "Guardar como datos brutos"
+
+        SAVE_EXCEL.Text = "Exportar como archivo Excel"
+        SAVE_GOOGLE.Text = "Exportar como archivo Google"
+        SAVE_AS_TEXT.Text = "Exportar como informe de texto"
+
+        Error_box.Text = "¡Error de carga!"
+        Error_box.Label1.Text = "No se ha encontrado Aquameter" + vbCrLf + _
+        "Asegúrese de que Aquameter está conectado, enchufado" + vbCrLf + "y que muestre el mensaje USB CONECTADO"
+
+        Google_warning_box.Text = "¡ADVERTENCIA de exportación de archivo Google!"
+        Google_warning_box.Label1.Text = "Algunos de los registros que intenta exportar" + vbCrLf + _
+        "no incluyen datos GPS. Estos registros no se pueden" + vbCrLf + "exportar a Google, por lo que se ignorarán."
+
+        Google_Map_box.Text = "¡ADVERTENCIA de Google Maps!"
+        Google_Map_box.Label1.Text = "Si desea ver todos los datos exportados en Google Maps, tendrá" + vbCrLf + _
+        "que desmarcar algunas de las casillas de los datos cargados." + vbCrLf + vbCrLf + _
+        "Google Earth puede mostrar todos los registros a la vez," + vbCrLf + "pero Google Maps solo puede mostrar hasta 200 registros a la vez." + vbCrLf + vbCrLf + _
+        "Si desea ver estos datos en Google Earth, haga clic en Continuar." + vbCrLf + _
+        "Si desea verlos en Google Maps, haga clic en Cancelar y" + vbCrLf + _
+        "desmarque algunos de los datos cargados."
+
+        Upload_Box.Text = "Cargar datos del Aquameter"
+        Upload_Box.Label1.Text = "Antes de continuar, asegúrese de que el Aquameter está conectado," + vbCrLf + _
+        "enchufado y que muestra el mensaje 'USB CONECTADO'" + vbCrLf + vbCrLf + "IMPORTANT NOTE" + vbCrLf + _
+        "The Aquameter must be running software version 4.03, 4.04 or" + vbCrLf + _
+        "version 5.00 and above to be compatible with this version of Aqualink."
+
+        File_Corrupt_Box.Text = "¡ERROR al abrir el archivo!"
+        File_Corrupt_Box.Label1.Text = "El archivo que intenta abrir está dañado o no está en el formato .amf reconocido"
+
+
+        GroupBox8.Text = "Datos cargados"
+        GroupBox1.Text = "Sensores ambientales"
+        GroupBox2.Text = "Electrodo de turbidez"
+        GroupBox3.Text = "Electrodo pH / ORP (REDOX)"
+        GroupBox4.Text = "Electrodo OD"
+        GroupBox5.Text = "Electrodo CE"
+        GroupBox6.Text = "Calculado"
+        GroupBox9.Text = "Encabezado del informe"
+
+        Upload_Box.OK_Button.Text = "Continuar"
+        Upload_Box.Cancel_Button.Text = "Cancelar"
+        Google_Map_box.OK_Button.Text = "Continuar"
+        Google_Map_box.Cancel_Button.Text = "Cancelar"
+
+        CheckAllBox.Text = "Marcar / desmarcar todos"
+
+        Label20.Text = "DAM:"
+        Label21.Text = "SDT:"
+        Label10.Text = "OD:"
+        Label17.Text = "CE:"
+
+        Label26.Text = " Operador:"
+        Label27.Text = "   Empresa:"
+        Label28.Text = "        Sitio:"
+        Label29.Text = "Etiq.     Fecha        Hora"
+
+        Depth_Label.Text = "Profundidad:"
+
+    End Sub
+
 #End Region
 
 #Region "GPS"
