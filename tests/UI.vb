@@ -97,11 +97,6 @@ Public Module UI
         Run(Sub() form.GetType().GetField(name, all).SetValue(form, value))
     End Sub
 
-    ''' <summary>Calls a private method of the form on the UI thread.</summary>
-    Public Sub CallPrivate(form As Form, name As String)
-        Run(Sub() form.GetType().GetMethod(name, all).Invoke(form, Nothing))
-    End Sub
-
     ''' <summary>A control of the form by its field name.</summary>
     Public Function Child(Of T)(form As Form, name As String) As T
         Return DirectCast(Field(form, name), T)
