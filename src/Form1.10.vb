@@ -142,10 +142,9 @@ Partial Public Class Form1
         If Data(Record, 165) = "I" Then AUX1_TYPE.Text = "Tryptophan" : AUX1_UNITS(Record) = "ug/L" : AUX1_TYPE_SHORT = "TPHAN" : AUX1_UNITS_SHORT = "ug/L" : GS_U = 1
 
 
-        ' Field 145 is compared as a number, so a non-numeric entry there throws. Only probe
-        ' version 9 gets a type label and a value; otherwise AUX1 stays 0 and AUX1_TYP stays
-        ' empty.
-        If PROBE_VER(Record) <> 9 Then Exit Sub
+        ' Only probe version 9 in field 145 gets a type label and a value; otherwise AUX1 stays 0
+        ' and AUX1_TYP stays empty.
+        If PROBE_VER(Record) <> "9" Then Exit Sub
 
         AUX1_TYP(Record) = AUX1_TYPE.Text + " (" + AUX1_UNITS(Record) + ")"
 
@@ -243,7 +242,7 @@ Partial Public Class Form1
         If Data(Record, 191) = "H" Then AUX2_TYPE.Text = "Crude Oil" : AUX2_UNITS(Record) = "ug/L" : AUX2_TYPE_SHORT = "C-Oil" : AUX2_UNITS_SHORT = "ug/L" : GS_U = 1
         If Data(Record, 191) = "I" Then AUX2_TYPE.Text = "Tryptophan" : AUX2_UNITS(Record) = "ug/L" : AUX2_TYPE_SHORT = "TPHAN" : AUX2_UNITS_SHORT = "ug/L" : GS_U = 1
 
-        If PROBE_VER(Record) <> 9 Then Exit Sub
+        If PROBE_VER(Record) <> "9" Then Exit Sub
 
         AUX2_TYP(Record) = AUX2_TYPE.Text + " (" + AUX2_UNITS(Record) + ")"
 

@@ -129,7 +129,7 @@ Partial Public Class Form1
 
         ' The type name set above stays visible after any of these exits. Only the reading and the
         ' gain are skipped.
-        If PROBE_VER(Record) <> 9 Then Exit Sub 'Old style probe so don't display
+        If PROBE_VER(Record) <> "9" Then Exit Sub 'Old style probe so don't display
 
         'No Probe connected
         If Data(Record, 215) = "" Then Exit Sub
@@ -304,7 +304,7 @@ Partial Public Class Form1
             GS_U = 1
         End If
 
-        If PROBE_VER(Record) <> 9 Then Exit Sub 'Old style probe so don't display
+        If PROBE_VER(Record) <> "9" Then Exit Sub 'Old style probe so don't display
 
         ' No Probe connected
         If Data(Record, 241) = "" Then Exit Sub

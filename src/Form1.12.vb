@@ -47,7 +47,7 @@ Partial Public Class Form1
 
         ' A reading is decoded only for probe version 9, a non-blank last digit and a code other
         ' than 3. Otherwise AUX5(Record) stays 0 and AUX5_TYP(Record) stays empty.
-        If PROBE_VER(Record) <> 9 Then Exit Sub
+        If PROBE_VER(Record) <> "9" Then Exit Sub
         If Data(Record, 267) = "" Then Exit Sub
         If Data(Record, 268) = "3" Then Exit Sub
 
@@ -147,7 +147,7 @@ Partial Public Class Form1
         AUX6_TYP(Record) = AUX6_TYPE.Text & " (" & AUX6_UNITS(Record) & ")"
 
 
-        If PROBE_VER(Record) <> 9 Then Exit Sub
+        If PROBE_VER(Record) <> "9" Then Exit Sub
         If Data(Record, 293) = "" Then Exit Sub
         If Data(Record, 294) = "3" Then Exit Sub
 
@@ -203,7 +203,7 @@ Partial Public Class Form1
         PROBE_VER(Record) = Data(Record, 145)
         AUX7(Record) = 0
 
-        If PROBE_VER(Record) <> 9 Then Exit Sub
+        If PROBE_VER(Record) <> "9" Then Exit Sub
         If Data(Record, 319) = "" Then Exit Sub
         ' A minus sign in the last digit column also means there is no reading.
         If Data(Record, 319) = "-" Then Exit Sub

@@ -107,46 +107,46 @@ Partial Public Class Form1
         End If
 
         ORP_BOX.Text = Data(Record, 139) & Data(Record, 140) & Data(Record, 141) & Data(Record, 142) & Data(Record, 143) & "." & Data(Record, 144) & " mV"
-        ' The ORP value, its calibration date and PROBE_VER are all set inside this check. When
-        ' field 140 is "-", ORP_CAL_BOX and PROBE_VER keep whatever they held before.
+        ' Only the ORP value is converted inside this check. When field 140 is "-", the ORP and
+        ' calibration boxes below are blanked.
         If Not Data(Record, 140) = "-" Then
             Convert_ORP()
             ' With this format, 1234.5 shows as "1,234.5 mV".
             ORP_BOX.Text = Format(orp(Record), "#,##0.0") & " mV"
-            If Data(Record, 140) = "-" Then
-                ORP_BOX.Text = ""
-            End If
-
-            'orp cal day 
-            Temp1 = 0
-            If Not Data(Record, 148) = "-" Then
-                Temp1 = CSng(Data(Record, 148)) * 10 + CSng(Data(Record, 149))
-            End If
-            Decade = "-20"
-            Convert_Month()
-
-            Convert_Month()
-            ' Each calibration reads a low and high pair from GS_Data, and Convert_GS_1DP leaves
-            ' the result in GS. Only versions above 5 append it to the date.
-            GS_L = GS_Data(Record, 12)
-            GS_H = GS_Data(Record, 13)
-            Convert_GS_1DP()
-
-            If METER_VER < 6 Then
-                ORP_CAL_BOX.Text = Data(Record, 146) & Data(Record, 147) & "-" & Month & Decade & Data(Record, 150) & Data(Record, 151)
-            End If
-            If METER_VER > 5 Then
-                ORP_CAL_BOX.Text = Data(Record, 146) & Data(Record, 147) & "-" & Month & Decade & Data(Record, 150) & Data(Record, 151) & "  " & GS & " mV"
-            End If
-            If Temp1 = 0 Then
-                ORP_CAL_BOX.Text = "-- --- --"
-            End If
-            If Data(Record, 140) = "-" Then
-                ORP_CAL_BOX.Text = ""
-            End If
-
-            PROBE_VER(Record) = Data(Record, 145)
         End If
+        If Data(Record, 140) = "-" Then
+            ORP_BOX.Text = ""
+        End If
+
+        'orp cal day 
+        Temp1 = 0
+        If Not Data(Record, 148) = "-" Then
+            Temp1 = CSng(Data(Record, 148)) * 10 + CSng(Data(Record, 149))
+        End If
+        Decade = "-20"
+        Convert_Month()
+
+        Convert_Month()
+        ' Each calibration reads a low and high pair from GS_Data, and Convert_GS_1DP leaves
+        ' the result in GS. Only versions above 5 append it to the date.
+        GS_L = GS_Data(Record, 12)
+        GS_H = GS_Data(Record, 13)
+        Convert_GS_1DP()
+
+        If METER_VER < 6 Then
+            ORP_CAL_BOX.Text = Data(Record, 146) & Data(Record, 147) & "-" & Month & Decade & Data(Record, 150) & Data(Record, 151)
+        End If
+        If METER_VER > 5 Then
+            ORP_CAL_BOX.Text = Data(Record, 146) & Data(Record, 147) & "-" & Month & Decade & Data(Record, 150) & Data(Record, 151) & "  " & GS & " mV"
+        End If
+        If Temp1 = 0 Then
+            ORP_CAL_BOX.Text = "-- --- --"
+        End If
+        If Data(Record, 140) = "-" Then
+            ORP_CAL_BOX.Text = ""
+        End If
+
+        PROBE_VER(Record) = Data(Record, 145)
 
         'ph7 cal day 
         Temp1 = 0
@@ -506,7 +506,7 @@ end0:
             GoTo end1
         End If
         'AUX1 ---------------------------------------------------------------------------------------------------------------------- 
-        If Data(Record, 145) = 9 Then
+        If Data(Record, 145) = "9" Then
             TURB_BOX.Text = ""
             TURB_ZERO_CAL_DATE_BOX.Text = ""
             TURB_RANGE_CAL_DATE_BOX.Text = ""

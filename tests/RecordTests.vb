@@ -78,10 +78,13 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Public Sub RecordWithoutPositionShowsWithoutError()
+    Public Sub RecordWithoutPositionOrORPShowsWithoutError()
         OpenRawData(form, DataFile("records.amf"))
         SelectRecord(1)
         Assert.Equal("23.52°C", Text("TEMP_BOX"))
+        ' The first record's ORP and its calibration do not stay.
+        Assert.Equal("", Text("ORP_BOX"))
+        Assert.Equal("", Text("ORP_CAL_BOX"))
         Assert.Equal("- --°--.----'", Text("LAT_BOX"))
         Assert.Equal("", Text("OSGB_BOX"))
         Assert.Equal("", Text("UTM_BOX"))
