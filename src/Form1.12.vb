@@ -241,7 +241,7 @@ Partial Public Class Form1
         ' A minus sign in column 17 means there is no temperature, and temp(Record) keeps its
         ' previous value.
         If Data(Record, 17) = "-" Then Exit Sub
-        If Data(Record, 16) <> "-" Then Lon(1) = Data(Record, 16)
+        If Data(Record, 16) <> "-" Then Lon(1) = Data(Record, 16) Else Lon(1) = 0
 
         Lon(2) = Data(Record, 17)
         If Data(Record, 18) <> "." Then Lon(3) = Data(Record, 18)

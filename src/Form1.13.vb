@@ -26,7 +26,7 @@ Partial Public Class Form1
     Private Sub Convert_DO()
 
 
-        If Data(Record, 50) = "-" Then
+        If Data(Record, 70) = "-" Then
 
         Else
             Lon(1) = Data(Record, 70)
