@@ -324,9 +324,8 @@ Trip1:
         If Maxrecord < 0 Then
             Beep()
         End If
-        ' Filesaved is cleared only when Maxrecord is above 1, that is, when three or more records
-        ' came in.
-        If Maxrecord > 1 Then
+        ' Filesaved is cleared when Maxrecord is 0 or more, that is, when any record came in.
+        If Maxrecord > -1 Then
             Filesaved = 0
         End If
         If SerialPort1.IsOpen = True Then

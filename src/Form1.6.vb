@@ -19,9 +19,9 @@ Partial Public Class Form1
         If German_Button.Checked = True Then SaveFileDialog1.Title = "Rohdaten nicht gespeichert! Nun auf Laufwerk speichern?"
         If Spanish_Button.Checked = True Then SaveFileDialog1.Title = "¡Los datos brutos no se han guardado! ¿Guardar en Disco ahora?"
         SaveFileDialog1.Filter = "Aquameter Files (*.amf)|*.amf"
-        SaveFileDialog1.DefaultExt = "Aquameter Files (*.amf)|*.amf"
+        SaveFileDialog1.DefaultExt = "amf"
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.FilterIndex = 1
 
         ' Cancel or an empty name returns before any file is opened, and Filesaved is left
         ' unchanged.
@@ -69,6 +69,7 @@ Partial Public Class Form1
 
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
 
+                If Data(xx, yy) = "," Then Data(xx, yy) = "."
                 Print(1, Data(xx, yy))
                 Print(1, ",")
             Next yy
@@ -86,6 +87,7 @@ ver6:
 
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
 
+                If Data(xx, yy) = "," Then Data(xx, yy) = "."
                 Print(1, Data(xx, yy))
                 Print(1, ",")
             Next yy
@@ -148,9 +150,14 @@ skip:
         GroupBox8.Refresh()
         Me.Cursor = Cursors.Arrow
         Exit Sub
-' Cleanup runs under Resume Next, so a failure here cannot jump back into this handler.
+' GoTo -1 ends the error that led here, so cleanup runs under Resume Next and a failure in it is
+' skipped. A close that cannot write what is left raises and keeps file number 1 open, so a second
+' close frees it.
 PROBLEM_SAVING:
+        On Error GoTo -1
         On Error Resume Next
+        FileClose(1)
+        FileClose(1)
         ProgressBar1.Visible = False
         GroupBox16.Visible = False
         GroupBox8.Refresh()
@@ -173,9 +180,9 @@ PROBLEM_SAVING:
         If German_Button.Checked = True Then SaveFileDialog1.Title = "Als Rohdaten speichern"
         If Spanish_Button.Checked = True Then SaveFileDialog1.Title = "Guardar datos brutos en formato .amf"
         SaveFileDialog1.Filter = "Aquameter Files (*.amf)|*.amf"
-        SaveFileDialog1.DefaultExt = "Aquameter Files (*.amf)|*.amf"
+        SaveFileDialog1.DefaultExt = "amf"
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.FilterIndex = 1
 
         If SaveFileDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
         If SaveFileDialog1.FileName = "" Then Exit Sub
@@ -185,8 +192,8 @@ PROBLEM_SAVING:
         ProgressBar1.Visible = True
         ProgressBar1.Value = 0
         Me.Refresh()
-        ' From here on, an error moves to the next statement, so only failures up to and including
-        ' opening the file reach PROBLEM_SAVING.
+        ' From here on, an error moves to the next statement, and any error met on the way reaches
+        ' PROBLEM_SAVING once the file is closed.
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         Print(1, "$")           ' RECORD VERSION
@@ -282,12 +289,14 @@ skip:
         GroupBox16.Visible = False
         GroupBox8.Refresh()
         FileClose(1)
+        If Err.Number <> 0 Then GoTo PROBLEM_SAVING
         FILE_NAME_BOX.Text = "Raw Data File: " & Filename
         Filesaved = 1
         Me.Cursor = Cursors.Arrow
         Exit Sub
 PROBLEM_SAVING:
         On Error Resume Next
+        FileClose(1)
         ProgressBar1.Visible = False
         GroupBox16.Visible = False
         GroupBox8.Refresh()

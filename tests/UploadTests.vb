@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.IO
 
 ''' <summary>Uploads from the stand-in meter, the upload's Cancel button and the unsaved-data prompt (jobs 2, 3 and 13).</summary>
@@ -73,6 +74,7 @@ Public Class UploadTests
         End Using
         Using New StandInMeter()
             started = BeginClick(form, "UPLOAD")
+            AnswerFile(form, "SaveFileDialog1", Nothing)
             Answer("Upload_Box", "OK_Button")
             Assert.StartsWith("Could not find Aquameter", Answer("Error_box", "OK_Button"))
             Finish(started)
@@ -92,11 +94,56 @@ Public Class UploadTests
         Answer("Upload_Box", "Cancel_Button")
         Finish(started)
 
+        ' A field that holds a comma is saved as a dot, as Save Raw Data saves it.
+        DirectCast(Field(form, "Data"), String(,))(0, 12) = ","
         Dim saved = NewPath(".amf")
         started = Begin(Sub() form.Close())
         AnswerFile(form, "SaveFileDialog1", saved)
         Finish(started)
-        Assert.Equal(File.ReadAllBytes(DataFile("records.amf")), File.ReadAllBytes(saved))
+        Dim expected = File.ReadAllBytes(DataFile("records.amf"))
+        expected(12 + 2 * 12) = AscW(".")
+        Assert.Equal(expected, File.ReadAllBytes(saved))
         File.Delete(saved)
+    End Sub
+
+    <Fact>
+    Public Sub AFullDiskShowsFileOpenErrorKeepsTheRecordsUnsavedAndALaterSaveWorks()
+        ' Two records are enough to be offered for saving.
+        Dim records = ManyRecords(2, 1)
+        Using New StandInMeter(records)
+            Upload()
+            WaitForTheRecords()
+        End Using
+        Assert.Equal(0, Field(form, "Filesaved"))
+
+        ' A small file system, filled up.
+        Dim full = NewPath("")
+        Directory.CreateDirectory(full)
+        Process.Start("mount", "-t tmpfs -o size=16k tmpfs " & full).WaitForExit()
+        Try
+            Try
+                File.WriteAllBytes(Path.Combine(full, "filler"), New Byte(32767) {})
+            Catch diskFull As IOException
+            End Try
+            Dim started = BeginClick(form, "UPLOAD")
+            AnswerFile(form, "SaveFileDialog1", Path.Combine(full, "prompted.amf"))
+            Answer("file_open_error", "OK_Button")
+            Answer("Upload_Box", "Cancel_Button")
+            Finish(started)
+            started = BeginClick(form, "SAVE_RAW_DATA")
+            AnswerFile(form, "SaveFileDialog1", Path.Combine(full, "saved.amf"))
+            Answer("file_open_error", "OK_Button")
+            Finish(started)
+        Finally
+            Process.Start("umount", full).WaitForExit()
+        End Try
+        Assert.Equal(0, Field(form, "Filesaved"))
+        Assert.Equal("Raw Data File: Not Saved", Text("FILE_NAME_BOX"))
+
+        Dim saved = NewPath(".amf")
+        SaveRawData(form, saved)
+        Assert.Equal(File.ReadAllBytes(records), File.ReadAllBytes(saved))
+        File.Delete(saved)
+        File.Delete(records)
     End Sub
 End Class
