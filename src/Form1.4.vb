@@ -51,8 +51,8 @@ Partial Public Class Form1
         If Spanish_Button.Checked Then SaveFileDialog1.Title = "Exportar datos en formato Google"
         SaveFileDialog1.Filter = "KML Files (*.kml)|*.kml"
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.DefaultExt = "KML Files (*.kml)|*.kml"
-        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.DefaultExt = "kml"
+        SaveFileDialog1.FilterIndex = 1
         SaveFileDialog1.ShowDialog()
 
         ' FileName was cleared before the dialog, so an empty name here means the user cancelled.
@@ -77,8 +77,9 @@ Partial Public Class Form1
         Print(1, "<Document>" & vbNewLine)
         Print(1, "  <name>Aquameter Data</name>" & vbNewLine)
         Print(1, "  <open>1</open>" & vbNewLine)
-        ' The chosen file path is written into the document description.
-        Print(1, "  <description>File " & Filename & "</description>" & vbNewLine)
+        ' The chosen file path is written into the document description, with its XML special
+        ' characters escaped.
+        Print(1, "  <description>File " & System.Security.SecurityElement.Escape(Filename) & "</description>" & vbNewLine)
         Print(1, "  <Style id=" & Chr(34) & "pushpin" & Chr(34) & ">" & vbNewLine)
         Print(1, "   <IconStyle>" & vbNewLine)
         Print(1, "    <Icon>" & vbNewLine)
@@ -188,7 +189,7 @@ Partial Public Class Form1
                         Convert_RES()
                         text_out = "<b>RES: </b>" & Format((res(Record)), "#####0") & " Ohm.cm<br>"
                         ' Resistivity is shown as dashes when the EC value is zero.
-                        If ec(Record) = 0 Then text_out = "<b>RES: ---- Ohm.cm<br>"
+                        If ec(Record) = 0 Then text_out = "<b>RES: </b>---- Ohm.cm<br>"
                     End If
                     Print(1, text_out)
                 End If

@@ -27,8 +27,8 @@ Partial Public Class Form1
         End If
         SaveFileDialog1.Filter = "XLS Files (*.xls)|*.xls"
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.DefaultExt = "XLS Files (*.xls)|*.xls"
-        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.DefaultExt = "xls"
+        SaveFileDialog1.FilterIndex = 1
         SaveFileDialog1.ShowDialog()
         If SaveFileDialog1.FileName = "" Then Exit Sub
         Filename = SaveFileDialog1.FileName
@@ -498,8 +498,8 @@ Err_Out:
         If Spanish_Button.Checked = True Then SaveFileDialog1.Title = "Exportar datos en formato de informe de texto"
         SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt"
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.DefaultExt = "Text Files (*.txt)|*.txt"
-        SaveFileDialog1.FilterIndex = 2
+        SaveFileDialog1.DefaultExt = "txt"
+        SaveFileDialog1.FilterIndex = 1
         SaveFileDialog1.ShowDialog()
         If SaveFileDialog1.FileName = "" Then Exit Sub
         Filename = SaveFileDialog1.FileName
