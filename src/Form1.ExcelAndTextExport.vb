@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub SAVE_EXCEL_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE_EXCEL.Click
+    Private Sub SAVE_EXCEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAVE_EXCEL.Click
         ' No export while Timer1 is running.
         If Timer1.Enabled = True Then Exit Sub
         On Error GoTo Err_Out
