@@ -57,7 +57,7 @@ Partial Public Class Form1
 
         ' Models are probed newest first: 6 with "Z", then 5 with "v", then 4 with "t". METER_VER
         ' and TOTAL_MEM are set before each loop so that they describe the model that answers when
-        ' the code jumps to Trip1.
+        ' the code jumps to Meter_found.
         METER_VER = 6
         TOTAL_MEM = 9998
         SENT_LENGTH = 320
@@ -74,7 +74,7 @@ Partial Public Class Form1
                 SerialPort1.DiscardOutBuffer()
 
                 SerialPort1.WriteLine("Z")
-                ' A short timeout keeps probing quick. Trip1 raises it to 2000 ms for the
+                ' A short timeout keeps probing quick. Meter_found raises it to 2000 ms for the
                 ' transfer.
                 SerialPort1.ReadTimeout = 200
                 CharX = SerialPort1.ReadByte
@@ -83,7 +83,7 @@ Partial Public Class Form1
                 ' ReadByte returns an Integer, so CharX and CharY hold its decimal text, and the
                 ' match is against that text.
                 If CharX = "36" And CharY = "53" Then
-                    GoTo Trip1
+                    GoTo Meter_found
                 End If
                 If SerialPort1.IsOpen = True Then
                     SerialPort1.Close()
@@ -114,7 +114,7 @@ Partial Public Class Form1
                 CharY = SerialPort1.ReadByte
 
                 If CharX = "36" And CharY = "50" Then
-                    GoTo Trip1
+                    GoTo Meter_found
                 End If
                 If SerialPort1.IsOpen = True Then
                     SerialPort1.Close()
@@ -143,7 +143,7 @@ Partial Public Class Form1
                 CharY = SerialPort1.ReadByte
 
                 If CharX = "36" And CharY = "36" Then
-                    GoTo Trip1
+                    GoTo Meter_found
                 End If
                 If SerialPort1.IsOpen = True Then
                     SerialPort1.Close()
@@ -198,7 +198,7 @@ Partial Public Class Form1
         End If
         Exit Sub
 
-Trip1:
+Meter_found:
         Max_d4 = Chr(SerialPort1.ReadByte)
         Max_d3 = Chr(SerialPort1.ReadByte)
         Max_d2 = Chr(SerialPort1.ReadByte)
@@ -241,16 +241,16 @@ Trip1:
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If Maxrecord < 0 Then
-            GoTo Trip1
+            GoTo Transfer_done
         End If
         If Cancel_Flag = 1 Then
-            GoTo L3
+            GoTo Transfer_failed
         End If
 
 
-        ' Any read timeout or conversion error from here on goes to L3, which keeps whatever
-        ' records were complete.
-        On Error GoTo L3
+        ' Any read timeout or conversion error from here on goes to Transfer_failed, which keeps
+        ' whatever records were complete.
+        On Error GoTo Transfer_failed
         ' The guard avoids dividing by zero when there is a single record. For example, xx 4 of
         ' Maxrecord 8 shows 50.
         If Maxrecord > 0 Then
@@ -307,16 +307,16 @@ Trip1:
             CharY = SerialPort1.ReadByte
 
             ' The upload is accepted only if this two-byte trailer matches. Any other reply goes
-            ' to L3.
+            ' to Transfer_failed.
             If CharX = "36" And CharY = "36" Then
-                GoTo Trip1
+                GoTo Transfer_done
             End If
-            GoTo L3
+            GoTo Transfer_failed
 
         End If
         Exit Sub
 
-Trip1:
+Transfer_done:
         If Timer1.Enabled = True Then
             Timer1.Enabled = False
         End If
@@ -360,9 +360,9 @@ Trip1:
         On Error Resume Next
         Exit Sub
 
-L3:
+Transfer_failed:
 
-        ' This stops errors during cleanup from jumping back into L3.
+        ' This stops errors during cleanup from jumping back into Transfer_failed.
         On Error Resume Next
         If Timer1.Enabled = True Then
             Timer1.Enabled = False
@@ -393,9 +393,9 @@ L3:
         Beep()
         Error_box.ShowDialog()
         ' Filecount starts at -1 and counts only fully read records. If a failure hits while
-        ' reading record 3, Filecount is 2, so Trip1 lists just records 0 to 2.
+        ' reading record 3, Filecount is 2, so Transfer_done lists just records 0 to 2.
         Maxrecord = Filecount
-        GoTo Trip1
+        GoTo Transfer_done
 
     End Sub
 
