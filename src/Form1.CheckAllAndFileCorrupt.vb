@@ -17,14 +17,14 @@ Partial Public Class Form1
         If CheckAllBox.Checked = True Then
             ' Maxrecord is the last index, inclusive, so the list and Data need at least Maxrecord
             ' + 1 rows or SetItemChecked throws.
-            For Me.xx = 0 To CInt(Maxrecord)
+            For xx = 0 To Maxrecord
                 CheckedListBox1.SetItemChecked(xx, True)
                 ' A "-" in column 17 marks an excluded record, which ends up unticked.
                 If Data(xx, 17) = "-" Then CheckedListBox1.SetItemChecked(xx, False)
             Next
         End If
         If CheckAllBox.Checked = False Then
-            For Me.xx = 0 To CInt(Maxrecord)
+            For xx = 0 To Maxrecord
                 CheckedListBox1.SetItemChecked(xx, False)
             Next
         End If

@@ -183,7 +183,7 @@ Partial Public Class Form1
         If GS_H > 127 Then Neg_FLAG = -1
         ' Must follow the sign test above for the same reason as in Convert_GS_0DP.
         If GS_H > 127 Then GS_H = GS_H - 128
-        GS = CSng(((GS_H * 256) + (GS_L)) / 10 * Neg_FLAG)
+        GS = ((GS_H * 256) + (GS_L)) / 10 * Neg_FLAG
 
     End Sub
 
@@ -196,7 +196,7 @@ Partial Public Class Form1
         If GS_H > 127 Then Neg_FLAG = -1
         ' Must follow the sign test above for the same reason as in Convert_GS_0DP.
         If GS_H > 127 Then GS_H = GS_H - 128
-        GS = CSng(((GS_H * 256) + (GS_L)) / 100 * Neg_FLAG)
+        GS = ((GS_H * 256) + (GS_L)) / 100 * Neg_FLAG
 
 
     End Sub

@@ -97,7 +97,7 @@ Partial Public Class Form1
             ' Guarded so a single record does not divide by zero; Record 5 of Maxrecord 10 gives
             ' 50.
             If Maxrecord > 0 Then ProgressBar1.Value = (Record / Maxrecord) * 100
-            TextBox1.Text = "Exporting " & CStr(Record + 1) & " of " & vbNewLine & CStr(Maxrecord + 1) & " Records"
+            TextBox1.Text = "Exporting " & Record + 1 & " of " & vbNewLine & Maxrecord + 1 & " Records"
             TextBox1.Refresh()
             If Record = 0 Then GroupBox16.Refresh()
             If CheckedListBox1.GetItemChecked(Record) Then

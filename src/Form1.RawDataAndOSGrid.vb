@@ -64,7 +64,7 @@ Partial Public Class Form1
         For xx = 0 To Maxrecord
             ' The guard avoids dividing by zero when there is a single record, in which case the
             ' bar stays at 0. For example, xx = 5 and Maxrecord = 10 gives 50.
-            If Maxrecord > 0 Then ProgressBar1.Value = CSng(xx / Maxrecord) * 100
+            If Maxrecord > 0 Then ProgressBar1.Value = xx / Maxrecord * 100
             For yy = 0 To SENT_LENGTH
 
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
@@ -82,7 +82,7 @@ Partial Public Class Form1
         GoTo skip
 ver6:
         For xx = 0 To Maxrecord
-            If Maxrecord > 0 Then ProgressBar1.Value = CSng(xx / Maxrecord) * 100
+            If Maxrecord > 0 Then ProgressBar1.Value = xx / Maxrecord * 100
             For yy = 0 To SENT_LENGTH
 
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
@@ -217,7 +217,7 @@ PROBLEM_SAVING:
         If METER_VER = 6 Then GoTo ver6
 
         For xx = 0 To Maxrecord
-            If Maxrecord > 0 Then ProgressBar1.Value = CSng(xx / Maxrecord) * 100
+            If Maxrecord > 0 Then ProgressBar1.Value = xx / Maxrecord * 100
             For yy = 0 To SENT_LENGTH
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
                 ' A field holding a single comma is written as a dot, so it cannot add an extra
@@ -234,7 +234,7 @@ PROBLEM_SAVING:
         GoTo skip
 ver6:
         For xx = 0 To Maxrecord
-            If Maxrecord > 0 Then ProgressBar1.Value = CSng(xx / Maxrecord) * 100
+            If Maxrecord > 0 Then ProgressBar1.Value = xx / Maxrecord * 100
             For yy = 0 To SENT_LENGTH
                 TextBox1.Text = "Saving " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
                 If Data(xx, yy) = "," Then Data(xx, yy) = "."
@@ -434,7 +434,7 @@ Show_records:
     ''' </summary>
     Private Sub Fill_Checkbox()
         CheckedListBox1.Items.Clear()
-        For xx = 0 To CInt(Maxrecord)
+        For xx = 0 To Maxrecord
             CheckedListBox1.Items.Add(Format(xx + 1, "0000") & "    " & Data(xx, 0) & Data(xx, 1) & "/" & Data(xx, 2) & Data(xx, 3) & "/" & Data(xx, 4) & Data(xx, 5) _
                 & "    " & Data(xx, 6) & Data(xx, 7) & ":" & Data(xx, 8) & Data(xx, 9) & ":" & Data(xx, 10) & Data(xx, 11), Data(xx, 17) <> "-")
         Next

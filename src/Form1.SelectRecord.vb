@@ -11,7 +11,7 @@ Partial Public Class Form1
         ' No selection gives -1, so fall back to row 0 before indexing Data.
         If Record < 0 Then Record = 0
         ' A "-" in column 19 marks the record as empty.
-        If Data(CInt(Record), 19) = "-" Then
+        If Data(Record, 19) = "-" Then
             Clear_all_boxes()
         Else
             Call fillboxes()

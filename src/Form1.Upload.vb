@@ -14,12 +14,10 @@ Partial Public Class Form1
             DATA_NOT_SAVED()
         End If
         Upload_Box.ShowDialog()
-        ' DialogResult converts to its numeric value, so 1 is OK and 2 is Cancel.
-        text_out = CType(Upload_Box.DialogResult, String)
-        If text_out = 2 Then  'NO   return
+        If Upload_Box.DialogResult = DialogResult.Cancel Then  'NO   return
             Exit Sub
         End If
-        If text_out = 1 Then  'yes 
+        If Upload_Box.DialogResult = DialogResult.OK Then  'yes 
             Upload_Box.Hide()
         End If
         Me.Refresh()
@@ -163,21 +161,21 @@ Partial Public Class Form1
         Me.Cursor = Cursors.Arrow
         Beep()
         If English_Button.Checked = True Then
-            Error_box.Label1.Text = "Could not find Aquameter" & Chr(13) & Chr(10) & "Ensure Aquameter is connected, switched on" & Chr(13) & Chr(10) & "and displaying the 'USB CONNECTED' message"
+            Error_box.Label1.Text = "Could not find Aquameter" & vbCrLf & "Ensure Aquameter is connected, switched on" & vbCrLf & "and displaying the 'USB CONNECTED' message"
         End If
         If French_Button.Checked = True Then
-            Error_box.Label1.Text = "Aquameter introuvable" & Chr(13) & Chr(10) & "Vérifier que l'Aquameter est connecté et allumé," & Chr(13) & Chr(10) & "et que le message 'USB CONNECTÉ' est affiché"
+            Error_box.Label1.Text = "Aquameter introuvable" & vbCrLf & "Vérifier que l'Aquameter est connecté et allumé," & vbCrLf & "et que le message 'USB CONNECTÉ' est affiché"
         End If
         If German_Button.Checked = True Then
-            Error_box.Label1.Text = "Aquameter nicht gefunden" & Chr(13) & Chr(10) & "Sicherstellen, dass Aquameter angeschlossen und eingeschaltet ist" & Chr(13) & Chr(10) & "und die Mitteilung 'USB ANGESCHLOSSEN' angezeigt wird"
+            Error_box.Label1.Text = "Aquameter nicht gefunden" & vbCrLf & "Sicherstellen, dass Aquameter angeschlossen und eingeschaltet ist" & vbCrLf & "und die Mitteilung 'USB ANGESCHLOSSEN' angezeigt wird"
         End If
         If Spanish_Button.Checked = True Then
-            Error_box.Label1.Text = "No se ha encontrado Aquameter" & Chr(13) & Chr(10) & "Asegúrese de que Aquameter está conectado, enchufado" & Chr(13) & Chr(10) & "y que muestre el mensaje USB CONECTADO"
+            Error_box.Label1.Text = "No se ha encontrado Aquameter" & vbCrLf & "Asegúrese de que Aquameter está conectado, enchufado" & vbCrLf & "y que muestre el mensaje USB CONECTADO"
         End If
         ' When no port exists at all, the no-port message replaces the text just set.
         If port_flag = 0 Then
             Error_box.Text = "Serial Port Error!"
-            Error_box.Label1.Text = "No USB serial port detected " & Chr(13) & Chr(10) & "Ensure Aquameter is connected, Windows drivers are" & Chr(13) & Chr(10) & "correctly installed and have had time to load" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "This can take several minutes"
+            Error_box.Label1.Text = "No USB serial port detected " & vbCrLf & "Ensure Aquameter is connected, Windows drivers are" & vbCrLf & "correctly installed and have had time to load" & vbCrLf & vbCrLf & "This can take several minutes"
         End If
 
         Error_box.ShowDialog()
@@ -193,7 +191,7 @@ Partial Public Class Form1
 
         If port_flag = 0 Then
             Error_box.Text = "Serial Port Error!"
-            Error_box.Label1.Text = "No USB serial port detected " & Chr(13) & Chr(10) & "Ensure drivers are correctly installed and have had time to load"
+            Error_box.Label1.Text = "No USB serial port detected " & vbCrLf & "Ensure drivers are correctly installed and have had time to load"
             Exit Sub
         End If
         Exit Sub
@@ -254,10 +252,10 @@ Meter_found:
         ' The guard avoids dividing by zero when there is a single record. For example, xx 4 of
         ' Maxrecord 8 shows 50.
         If Maxrecord > 0 Then
-            ProgressBar1.Value = CType(xx / Maxrecord * 100, Integer)
+            ProgressBar1.Value = xx / Maxrecord * 100
         End If
 
-        TextBox1.Text = "Uploading " & CType(xx + 1, String) & " of " & Chr(13) & Chr(10) & CType(Maxrecord + 1, String) & " Records"
+        TextBox1.Text = "Uploading " & xx + 1 & " of " & vbCrLf & Maxrecord + 1 & " Records"
 
         TextBox1.Refresh()
 
@@ -371,16 +369,16 @@ Transfer_failed:
         Button1.Visible = False
         Me.Cursor = Cursors.Arrow
         If English_Button.Checked = True Then
-            Error_box.Label1.Text = "        There was a problem with the data transfer" & Chr(13) & Chr(10) & "        Please try again"
+            Error_box.Label1.Text = "        There was a problem with the data transfer" & vbCrLf & "        Please try again"
         End If
         If French_Button.Checked = True Then
-            Error_box.Label1.Text = "Un problème est survenu durant le transfert des données" & Chr(13) & Chr(10) & "Veuillez réessayer"
+            Error_box.Label1.Text = "Un problème est survenu durant le transfert des données" & vbCrLf & "Veuillez réessayer"
         End If
         If German_Button.Checked = True Then
-            Error_box.Label1.Text = "Ein Problem trat während der Datenübertragung auf" & Chr(13) & Chr(10) & "Probieren Sie es noch mal"
+            Error_box.Label1.Text = "Ein Problem trat während der Datenübertragung auf" & vbCrLf & "Probieren Sie es noch mal"
         End If
         If Spanish_Button.Checked = True Then
-            Error_box.Label1.Text = "Ocurrió un problema con la transferencia de datos" & Chr(13) & Chr(10) & "Vuelva a intentarlo"
+            Error_box.Label1.Text = "Ocurrió un problema con la transferencia de datos" & vbCrLf & "Vuelva a intentarlo"
         End If
         If SerialPort1.IsOpen = True Then
             SerialPort1.DiscardInBuffer()
@@ -409,8 +407,8 @@ Transfer_failed:
     ''' </summary>
     Private Sub Show_meter_details()
         Equipment_box.Enabled = True
-        Meter_details_box.Text = "S/N:" & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " S/W:" & CType(MFW(1), String) & "." & CType(MFW(2), String) & CType(MFW(3), String)
-        data_filename = "Aquameter " & CType(MSN(1), String) & CType(MSN(2), String) & CType(MSN(3), String) & CType(MSN(4), String) & CType(MSN(5), String) & CType(MSN(6), String) & CType(MSN(7), String) & CType(MSN(8), String) & CType(MSN(9), String) & " Data"
+        Meter_details_box.Text = "S/N:" & MSN(1) & MSN(2) & MSN(3) & MSN(4) & MSN(5) & MSN(6) & MSN(7) & MSN(8) & MSN(9) & " S/W:" & MFW(1) & "." & MFW(2) & MFW(3)
+        data_filename = "Aquameter " & MSN(1) & MSN(2) & MSN(3) & MSN(4) & MSN(5) & MSN(6) & MSN(7) & MSN(8) & MSN(9) & " Data"
     End Sub
 
 End Class
