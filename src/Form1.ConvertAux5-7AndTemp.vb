@@ -9,7 +9,7 @@ Partial Public Class Form1
 
 #Region "Convert AUX5"
     ''' <summary>
-    ''' Decodes the first auxiliary channel of the current Record: the type comes from column 269,
+    ''' Decodes the AUX5 channel of the current Record: the type comes from column 269,
     ''' six digits from columns 262 to 267, and the sign and decimal code from column 268.
     ''' </summary>
     Private Sub Convert_AUX5()

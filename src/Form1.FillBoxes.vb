@@ -125,8 +125,6 @@ Partial Public Class Form1
         End If
         Decade = "-20"
         Convert_Month()
-
-        Convert_Month()
         ' Each calibration reads a low and high pair from GS_Data, and Convert_GS_1DP leaves
         ' the result in GS. Only versions above 5 append it to the date.
         GS_L = GS_Data(Record, 12)

@@ -39,7 +39,7 @@ Partial Public Class Form1
         "If you intend to view in Google Maps, click Cancel then" + vbCrLf + "un-ckeck some of the Uploaded Data."
 
         Upload_Box.Text = "Upload Data From Aquameter"
-        ' The compatibility note is the same English text in all three handlers, so an edit to it
+        ' The compatibility note is the same English text in all four handlers, so an edit to it
         ' must be made in each.
         Upload_Box.Label1.Text = "Before proceeding, please ensure an Aquameter is connected," + vbCrLf + _
         "switched on and displaying the ‘USB CONNECTED’ message" + vbCrLf + vbCrLf + "IMPORTANT NOTE" + vbCrLf + _

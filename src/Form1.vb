@@ -112,7 +112,7 @@ Partial Public Class Form1
   ''' In VB.NET one As clause gives its type to every name in the comma list, so B2, B3 and B7 are
   ''' all Double. The same holds for every comma list in these declarations.
   ''' </summary>
-  Dim B2, B3, B7 As Double           'Variables used in metric-English conversion box
+  Dim B2, B3, B7 As Double           'Variables used in the UTM conversion (map_to_UTM)
   Dim C7 As String
   Dim F7, F9, F11, F13 As Double
   Dim E16, F16, G16, H16, I16 As Double
