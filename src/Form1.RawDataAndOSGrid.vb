@@ -1,6 +1,5 @@
 Imports System.Threading
 Imports System.IO.Ports
-Imports AquaLink.Form1
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
